@@ -2,14 +2,6 @@ Imports System.Math
 Imports System.Data.OleDb
 Partial Module Module1
     ''' <summary>
-    ''' These module-level fields keep the last computed averages after ColumnAverages returns. They
-    ''' are overwritten on every call.
-    ''' </summary>
-    Public AvgMarketCap As Long, AvgPrice As Decimal, AvgEPS As Decimal, AvgDPS As Decimal, AvgPE As Decimal, AvgEY As Decimal, _
-           AvgPEG As Decimal, AvgPS As Decimal, AvgDY As Decimal, AvgDR As Decimal, AvgDC As Decimal, AvgBV As Decimal, AvgPB As Decimal, _
-           AvgROE As Decimal, ZeroCount As Integer, ZeroCount2 As Integer
-
-    ''' <summary>
     ''' Averages the non-zero cells of grid columns 5 to 12, 15 to 17 and 19 to 21, then writes each
     ''' result to its own label. Cell index n always maps to the same Avg field and label.
     ''' </summary>
