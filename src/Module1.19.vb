@@ -243,7 +243,7 @@ Partial Module Module1
         ' Other routines look this table up by the name "Test".
         objAdapter1.Fill(objDataset1, "Test")
         objConnection1.Close()
-        ClearLabels()
+        ClearLabels2()
         ClearLabels3()
 
     End Sub
