@@ -1,0 +1,43 @@
+Imports System.IO
+
+''' <summary>
+''' Each test starts the program's own Form1 on a start list, a favourites file and a copy of
+''' Companies.csv in a folder of its own, the way the start command lays them out.
+''' </summary>
+Public MustInherit Class FormTest
+    Private Shared ReadOnly WorkFolder As String = Path.Combine(Path.GetTempPath(), "screener-tests")
+
+    ''' <summary>Where one of the program's C:\Easyfund paths lies with MONO_IOMAP=all.</summary>
+    Protected Shared Function Easyfund(ByVal ParamArray parts() As String) As String
+        Return Path.Combine({WorkFolder, "C:", "Easyfund"}.Concat(parts).ToArray())
+    End Function
+
+    <SetUp>
+    Public Sub LayOutFiles()
+        If Directory.Exists(WorkFolder) Then Directory.Delete(WorkFolder, True)
+        Directory.CreateDirectory(Easyfund("Data Updates"))
+        Environment.CurrentDirectory = WorkFolder
+        File.Copy(Path.Combine(TestContext.CurrentContext.TestDirectory, "Companies.csv"), Easyfund("Data Updates", "Companies.csv"))
+        File.WriteAllLines(Easyfund("Easyfund.txt"), {"Companies.csv", "NYSE"})
+        ' A new process starts with no file name or exchange in Module1.
+        strFileName2 = Nothing
+        ECode = Nothing
+        WindowsApplication1.My.MyProject.Forms.Form1 = Nothing
+    End Sub
+
+    <TearDown>
+    Public Sub CloseForm()
+        WindowsApplication1.My.MyProject.Forms.Form1 = Nothing
+    End Sub
+
+    Protected Shared Function StartForm() As Form1
+        Dim form As Form1 = WindowsApplication1.My.MyProject.Forms.Form1
+        form.Show()
+        Application.DoEvents()
+        Return form
+    End Function
+
+    Protected Shared Function Symbols(ByVal grid As DataGridView) As String()
+        Return (From row As DataGridViewRow In grid.Rows Where Not row.IsNewRow Select CStr(row.Cells(0).Value)).ToArray()
+    End Function
+End Class
