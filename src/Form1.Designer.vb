@@ -2280,10 +2280,6 @@ Partial Class Form1
         Me.WebBrowser3.Size = New System.Drawing.Size(1160, 690)
         Me.WebBrowser3.TabIndex = 1
         '
-        'OpenFileDialog1
-        '
-        Me.OpenFileDialog1.InitialDirectory = "C:\Easyfund\Data Updates\"
-        '
         'Form1
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
