@@ -13,7 +13,7 @@ Partial Module Module1
         On Error Resume Next
         Select Case Form1.ListBox3.SelectedIndex
             ' Indices 0, 6, 10, 12, 17, 20, 24, 28, 30 and 32 are headings. They filter on Name
-            ' instead of an industry group and subtract 1 from the displayed count.
+            ' instead of an industry group.
             Case 0
                 dv = New DataView(dt(EXCHANGE))
                 ' Selects only rows whose Name equals this exact string, which is how a heading
@@ -46,8 +46,7 @@ Partial Module Module1
                 ClearLabels2()
                 ClearLabels3()
                 NumberOfRecords = Form1.DataGridView1.RowCount
-                ' Shows RowCount as read, with no -1, unlike the heading cases.
-                Form1.Label139.Text = NumberOfRecords
+                Form1.Label139.Text = NumberOfRecords - 1
                 LoadSearchDataTable()
                 ColumnAverages()
             Case 2
@@ -58,7 +57,7 @@ Partial Module Module1
                 ClearLabels2()
                 ClearLabels3()
                 NumberOfRecords = Form1.DataGridView1.RowCount
-                Form1.Label139.Text = NumberOfRecords
+                Form1.Label139.Text = NumberOfRecords - 1
                 LoadSearchDataTable()
                 ColumnAverages()
             Case 3
@@ -69,7 +68,7 @@ Partial Module Module1
                 ClearLabels2()
                 ClearLabels3()
                 NumberOfRecords = Form1.DataGridView1.RowCount
-                Form1.Label139.Text = NumberOfRecords
+                Form1.Label139.Text = NumberOfRecords - 1
                 LoadSearchDataTable()
                 ColumnAverages()
             Case 4
@@ -80,7 +79,7 @@ Partial Module Module1
                 ClearLabels2()
                 ClearLabels3()
                 NumberOfRecords = Form1.DataGridView1.RowCount
-                Form1.Label139.Text = NumberOfRecords
+                Form1.Label139.Text = NumberOfRecords - 1
                 LoadSearchDataTable()
                 ColumnAverages()
             Case 5
@@ -91,7 +90,7 @@ Partial Module Module1
                 ClearLabels2()
                 ClearLabels3()
                 NumberOfRecords = Form1.DataGridView1.RowCount
-                Form1.Label139.Text = NumberOfRecords
+                Form1.Label139.Text = NumberOfRecords - 1
                 LoadSearchDataTable()
                 ColumnAverages()
             Case 6
@@ -113,7 +112,7 @@ Partial Module Module1
                 ClearLabels2()
                 ClearLabels3()
                 NumberOfRecords = Form1.DataGridView1.RowCount
-                Form1.Label139.Text = NumberOfRecords
+                Form1.Label139.Text = NumberOfRecords - 1
                 LoadSearchDataTable()
                 ColumnAverages()
             Case 8
@@ -124,7 +123,7 @@ Partial Module Module1
                 ClearLabels2()
                 ClearLabels3()
                 NumberOfRecords = Form1.DataGridView1.RowCount
-                Form1.Label139.Text = NumberOfRecords
+                Form1.Label139.Text = NumberOfRecords - 1
                 LoadSearchDataTable()
                 ColumnAverages()
             Case 9
@@ -135,7 +134,7 @@ Partial Module Module1
                 ClearLabels2()
                 ClearLabels3()
                 NumberOfRecords = Form1.DataGridView1.RowCount
-                Form1.Label139.Text = NumberOfRecords
+                Form1.Label139.Text = NumberOfRecords - 1
                 LoadSearchDataTable()
                 ColumnAverages()
             Case 10
@@ -157,7 +156,7 @@ Partial Module Module1
                 ClearLabels2()
                 ClearLabels3()
                 NumberOfRecords = Form1.DataGridView1.RowCount
-                Form1.Label139.Text = NumberOfRecords
+                Form1.Label139.Text = NumberOfRecords - 1
                 LoadSearchDataTable()
                 ColumnAverages()
             Case 12
@@ -179,7 +178,7 @@ Partial Module Module1
                 ClearLabels2()
                 ClearLabels3()
                 NumberOfRecords = Form1.DataGridView1.RowCount
-                Form1.Label139.Text = NumberOfRecords
+                Form1.Label139.Text = NumberOfRecords - 1
                 LoadSearchDataTable()
                 ColumnAverages()
             Case 14
@@ -190,7 +189,7 @@ Partial Module Module1
                 ClearLabels2()
                 ClearLabels3()
                 NumberOfRecords = Form1.DataGridView1.RowCount
-                Form1.Label139.Text = NumberOfRecords
+                Form1.Label139.Text = NumberOfRecords - 1
                 LoadSearchDataTable()
                 ColumnAverages()
             Case 15
@@ -201,7 +200,7 @@ Partial Module Module1
                 ClearLabels2()
                 ClearLabels3()
                 NumberOfRecords = Form1.DataGridView1.RowCount
-                Form1.Label139.Text = NumberOfRecords
+                Form1.Label139.Text = NumberOfRecords - 1
                 LoadSearchDataTable()
                 ColumnAverages()
             Case 16
@@ -212,7 +211,7 @@ Partial Module Module1
                 ClearLabels2()
                 ClearLabels3()
                 NumberOfRecords = Form1.DataGridView1.RowCount
-                Form1.Label139.Text = NumberOfRecords
+                Form1.Label139.Text = NumberOfRecords - 1
                 LoadSearchDataTable()
                 ColumnAverages()
             Case 17
@@ -234,7 +233,7 @@ Partial Module Module1
                 ClearLabels2()
                 ClearLabels3()
                 NumberOfRecords = Form1.DataGridView1.RowCount
-                Form1.Label139.Text = NumberOfRecords
+                Form1.Label139.Text = NumberOfRecords - 1
                 LoadSearchDataTable()
                 ColumnAverages()
             Case 19
@@ -245,7 +244,7 @@ Partial Module Module1
                 ClearLabels2()
                 ClearLabels3()
                 NumberOfRecords = Form1.DataGridView1.RowCount
-                Form1.Label139.Text = NumberOfRecords
+                Form1.Label139.Text = NumberOfRecords - 1
                 LoadSearchDataTable()
                 ColumnAverages()
             Case 20
@@ -267,7 +266,7 @@ Partial Module Module1
                 ClearLabels2()
                 ClearLabels3()
                 NumberOfRecords = Form1.DataGridView1.RowCount
-                Form1.Label139.Text = NumberOfRecords
+                Form1.Label139.Text = NumberOfRecords - 1
                 LoadSearchDataTable()
                 ColumnAverages()
             Case 22
@@ -278,7 +277,7 @@ Partial Module Module1
                 ClearLabels2()
                 ClearLabels3()
                 NumberOfRecords = Form1.DataGridView1.RowCount
-                Form1.Label139.Text = NumberOfRecords
+                Form1.Label139.Text = NumberOfRecords - 1
                 LoadSearchDataTable()
                 ColumnAverages()
             Case 23
@@ -289,7 +288,7 @@ Partial Module Module1
                 ClearLabels2()
                 ClearLabels3()
                 NumberOfRecords = Form1.DataGridView1.RowCount
-                Form1.Label139.Text = NumberOfRecords
+                Form1.Label139.Text = NumberOfRecords - 1
                 LoadSearchDataTable()
                 ColumnAverages()
             Case 24
@@ -311,7 +310,7 @@ Partial Module Module1
                 ClearLabels2()
                 ClearLabels3()
                 NumberOfRecords = Form1.DataGridView1.RowCount
-                Form1.Label139.Text = NumberOfRecords
+                Form1.Label139.Text = NumberOfRecords - 1
                 LoadSearchDataTable()
                 ColumnAverages()
             Case 26
@@ -322,7 +321,7 @@ Partial Module Module1
                 ClearLabels2()
                 ClearLabels3()
                 NumberOfRecords = Form1.DataGridView1.RowCount
-                Form1.Label139.Text = NumberOfRecords
+                Form1.Label139.Text = NumberOfRecords - 1
                 LoadSearchDataTable()
                 ColumnAverages()
             Case 27
@@ -333,7 +332,7 @@ Partial Module Module1
                 ClearLabels2()
                 ClearLabels3()
                 NumberOfRecords = Form1.DataGridView1.RowCount
-                Form1.Label139.Text = NumberOfRecords
+                Form1.Label139.Text = NumberOfRecords - 1
                 LoadSearchDataTable()
                 ColumnAverages()
             Case 28
@@ -355,7 +354,7 @@ Partial Module Module1
                 ClearLabels2()
                 ClearLabels3()
                 NumberOfRecords = Form1.DataGridView1.RowCount
-                Form1.Label139.Text = NumberOfRecords
+                Form1.Label139.Text = NumberOfRecords - 1
                 LoadSearchDataTable()
                 ColumnAverages()
             Case 30
@@ -377,7 +376,7 @@ Partial Module Module1
                 ClearLabels2()
                 ClearLabels3()
                 NumberOfRecords = Form1.DataGridView1.RowCount
-                Form1.Label139.Text = NumberOfRecords
+                Form1.Label139.Text = NumberOfRecords - 1
                 LoadSearchDataTable()
                 ColumnAverages()
             Case 32
@@ -399,7 +398,7 @@ Partial Module Module1
                 ClearLabels2()
                 ClearLabels3()
                 NumberOfRecords = Form1.DataGridView1.RowCount
-                Form1.Label139.Text = NumberOfRecords
+                Form1.Label139.Text = NumberOfRecords - 1
                 LoadSearchDataTable()
                 ColumnAverages()
         End Select
