@@ -167,105 +167,445 @@ Partial Module Module1
 
             Case 2
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] < 10000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 3
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] < 25000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 4
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] < 50000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 5
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] < 75000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 6
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] < 100000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 7
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] < 250000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 8
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] < 500000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 9
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] < 750000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 10
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] < 1000000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 11
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] < 10000000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 12
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] < 25000000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 13
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] < 50000000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 14
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] < 75000000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 15
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] < 100000000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 16
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] < 250000000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 17
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] < 500000000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 18
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] > 1000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 19
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] > 5000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 20
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] > 10000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 21
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] > 25000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 22
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] > 50000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 23
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] > 75000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 24
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] > 100000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 25
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] > 250000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 26
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] > 500000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 27
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] > 750000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 28
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] > 1000000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 29
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] > 10000000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 30
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] > 25000000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 31
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] > 50000000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 32
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] > 75000000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 33
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] > 100000000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 34
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] > 250000000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
             Case 35
                 '***********************************************************************
+                dv = New DataView(dt2(EXCHANGE))
+                dv.RowFilter = "[Market Capitalisation] > 500000000"
+                Form1.DataGridView1.DataSource = dv
+                Form1.DataGridView2.DataSource = dv
+                ClearLabels2()
+                ClearLabels3()
+                NumberOfRecords = Form1.DataGridView1.RowCount
+                Form1.Label139.Text = (NumberOfRecords - 1)
+                LoadSearchDataTable()
+                ColumnAverages()
 
         End Select
 
