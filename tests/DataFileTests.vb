@@ -15,7 +15,7 @@ Public Class DataFileTests
                                 End Sub
         answer.Start()
 
-        form.Button1.PerformClick()
+        Click(form.Button1)
         form.ListBox1.SelectedIndex = 1
 
         Assert.That(Symbols(form.DataGridView1), [Is].EqualTo({"CAM"}))
@@ -40,11 +40,11 @@ Public Class DataFileTests
     Public Sub ALetterKeepsItsNamesAndAllBringsEveryRowBack()
         Dim form As Form1 = StartForm()
 
-        form.Button3.PerformClick()
+        Click(form.Button3)
         Assert.That(Symbols(form.DataGridView1), [Is].EqualTo({"BBB", "BCC"}))
         Assert.That(form.Label139.Text, [Is].EqualTo("2"))
 
-        form.Button28.PerformClick()
+        Click(form.Button28)
         Assert.That(Symbols(form.DataGridView1), [Is].EqualTo({"AAA", "BBB", "BCC"}))
         Assert.That(form.Label139.Text, [Is].EqualTo("3"))
         Assert.That(form.Label177.Text, [Is].EqualTo("30.00"))
@@ -54,7 +54,7 @@ Public Class DataFileTests
     Public Sub ALetterThatNoNameStartsWithLeavesAnEmptyGrid()
         Dim form As Form1 = StartForm()
 
-        form.Button27.PerformClick()
+        Click(form.Button27)
 
         Assert.That(Symbols(form.DataGridView1), [Is].Empty)
         Assert.That(form.Label139.Text, [Is].EqualTo("0"))

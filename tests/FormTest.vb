@@ -37,6 +37,16 @@ Public MustInherit Class FormTest
         Return form
     End Function
 
+    ''' <summary>Brings the button's tab to the front, as a user does, and clicks it.</summary>
+    Protected Shared Sub Click(ByVal button As Button)
+        Dim page As Control = button.Parent
+        Do Until TypeOf page Is TabPage
+            page = page.Parent
+        Loop
+        DirectCast(page.Parent, TabControl).SelectedTab = DirectCast(page, TabPage)
+        button.PerformClick()
+    End Sub
+
     Protected Shared Function Symbols(ByVal grid As DataGridView) As String()
         Return (From row As DataGridViewRow In grid.Rows Where Not row.IsNewRow Select CStr(row.Cells(0).Value)).ToArray()
     End Function
