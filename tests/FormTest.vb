@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Reflection
 
 ''' <summary>
 ''' Each test starts the program's own Form1 on a start list, a favourites file and a copy of
@@ -45,6 +46,12 @@ Public MustInherit Class FormTest
         Loop
         DirectCast(page.Parent, TabControl).SelectedTab = DirectCast(page, TabPage)
         button.PerformClick()
+    End Sub
+
+    ''' <summary>Raises the grid's CellClick for a cell of the row, as a mouse click on it does.</summary>
+    Protected Shared Sub ClickRow(ByVal grid As DataGridView, ByVal row As Integer)
+        Dim onCellClick As MethodInfo = GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance)
+        onCellClick.Invoke(grid, {New DataGridViewCellEventArgs(1, row)})
     End Sub
 
     Protected Shared Function Symbols(ByVal grid As DataGridView) As String()
