@@ -23,7 +23,6 @@ Public MustInherit Class FormTest
         ' A new process starts with no file name or exchange in Module1.
         strFileName2 = Nothing
         ECode = Nothing
-        WindowsApplication1.My.MyProject.Forms.Form1 = Nothing
     End Sub
 
     <TearDown>
