@@ -32,11 +32,10 @@ Partial Module Module1
             dr(3) = Form1.DataGridView3.Rows(intRows02).Cells(3).Value
             dr(4) = Form1.DataGridView3.Rows(intRows02).Cells(4).Value
 
-            ' If column 5 cannot be converted to Decimal, the assignment is skipped and MarketCap
-            ' still holds the previous row's value, which then goes into dr(5).
-            MarketCap = CDec(Form1.DataGridView3.Rows(intRows02).Cells(5).Value)
+            ' If column 5 cannot be converted to Decimal, the assignment is skipped and dr(5)
+            ' stays empty.
+            dr(5) = CDec(Form1.DataGridView3.Rows(intRows02).Cells(5).Value)
 
-            dr(5) = MarketCap
             dr(6) = Form1.DataGridView3.Rows(intRows02).Cells(6).Value
             dr(7) = Form1.DataGridView3.Rows(intRows02).Cells(7).Value
             dr(8) = Form1.DataGridView3.Rows(intRows02).Cells(8).Value
@@ -278,9 +277,8 @@ Partial Module Module1
             dr(3) = Form1.DataGridView1.Rows(intRows).Cells(3).Value
             dr(4) = Form1.DataGridView1.Rows(intRows).Cells(4).Value
 
-            MarketCap = CDec(Form1.DataGridView1.Rows(intRows).Cells(5).Value)
+            dr(5) = CDec(Form1.DataGridView1.Rows(intRows).Cells(5).Value)
 
-            dr(5) = MarketCap
             dr(6) = Form1.DataGridView1.Rows(intRows).Cells(6).Value
             dr(7) = Form1.DataGridView1.Rows(intRows).Cells(7).Value
             dr(8) = Form1.DataGridView1.Rows(intRows).Cells(8).Value

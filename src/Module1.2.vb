@@ -37,10 +37,8 @@ Partial Module Module1
             dr.Item(2) = Form1.DataGridView1.Rows(k).Cells(2).Value
             dr.Item(3) = Form1.DataGridView1.Rows(k).Cells(3).Value
             dr.Item(4) = Form1.DataGridView1.Rows(k).Cells(4).Value
-            ' If CDec cannot convert the cell, the assignment is skipped. MarketCap then keeps the
-            ' previous row's value, and that value is written to column 5.
-            MarketCap = CDec(Form1.DataGridView1.Rows(k).Cells(5).Value)
-            dr.Item(5) = (MarketCap)
+            ' If CDec cannot convert the cell, the assignment is skipped and column 5 stays empty.
+            dr.Item(5) = CDec(Form1.DataGridView1.Rows(k).Cells(5).Value)
             dr.Item(6) = Form1.DataGridView1.Rows(k).Cells(6).Value
             dr.Item(7) = Form1.DataGridView1.Rows(k).Cells(7).Value
             dr.Item(8) = Form1.DataGridView1.Rows(k).Cells(8).Value
@@ -130,9 +128,8 @@ Partial Module Module1
             dr.Item(2) = Form1.DataGridView1.Rows(k).Cells(2).Value
             dr.Item(3) = Form1.DataGridView1.Rows(k).Cells(3).Value
             dr.Item(4) = Form1.DataGridView1.Rows(k).Cells(4).Value
-            ' A cell that cannot be converted leaves the previous row's MarketCap in column 5.
-            MarketCap = CDec(Form1.DataGridView1.Rows(k).Cells(5).Value)
-            dr.Item(5) = (MarketCap)
+            ' A cell that cannot be converted leaves column 5 empty.
+            dr.Item(5) = CDec(Form1.DataGridView1.Rows(k).Cells(5).Value)
             dr.Item(6) = Form1.DataGridView1.Rows(k).Cells(6).Value
             dr.Item(7) = Form1.DataGridView1.Rows(k).Cells(7).Value
             dr.Item(8) = Form1.DataGridView1.Rows(k).Cells(8).Value
@@ -215,9 +212,8 @@ Partial Module Module1
             dr.Item(2) = Form1.DataGridView1.Rows(k).Cells(2).Value
             dr.Item(3) = Form1.DataGridView1.Rows(k).Cells(3).Value
             dr.Item(4) = Form1.DataGridView1.Rows(k).Cells(4).Value
-            ' A cell that cannot be converted leaves the previous row's MarketCap in column 5.
-            MarketCap = CDec(Form1.DataGridView1.Rows(k).Cells(5).Value)
-            dr.Item(5) = (MarketCap)
+            ' A cell that cannot be converted leaves column 5 empty.
+            dr.Item(5) = CDec(Form1.DataGridView1.Rows(k).Cells(5).Value)
             dr.Item(6) = Form1.DataGridView1.Rows(k).Cells(6).Value
             dr.Item(7) = Form1.DataGridView1.Rows(k).Cells(7).Value
             dr.Item(8) = Form1.DataGridView1.Rows(k).Cells(8).Value

@@ -40,9 +40,8 @@ Partial Module Module1
             dr(4) = Form1.DataGridView1.Rows(x).Cells(4).Value
             ' CDec raises an error on a value it cannot convert, such as an empty cell or text. On
             ' Error Resume Next then carries on with the next statement instead of stopping the
-            ' load.
-            MarketCap = CDec(Form1.DataGridView1.Rows(x).Cells(5).Value) ' convert value to decimal
-            dr(5) = MarketCap
+            ' load, and column 5 stays empty.
+            dr(5) = CDec(Form1.DataGridView1.Rows(x).Cells(5).Value) ' convert value to decimal
             dr(6) = Form1.DataGridView1.Rows(x).Cells(6).Value
             dr(7) = Form1.DataGridView1.Rows(x).Cells(7).Value
             dr(8) = Form1.DataGridView1.Rows(x).Cells(8).Value

@@ -346,9 +346,8 @@ Module Module1
             dr(3) = Form1.DataGridView1.Rows(i).Cells(3).Value
             dr(4) = Form1.DataGridView1.Rows(i).Cells(4).Value
             ' If this cell can't be converted, On Error Resume Next skips the assignment and
-            ' MarketCap keeps the figure from an earlier row, which is then written to column 5.
-            MarketCap = CDec(Form1.DataGridView1.Rows(i).Cells(5).Value)
-            dr(5) = MarketCap
+            ' column 5 of the new row stays empty.
+            dr(5) = CDec(Form1.DataGridView1.Rows(i).Cells(5).Value)
             dr(6) = Form1.DataGridView1.Rows(i).Cells(6).Value
             dr(7) = Form1.DataGridView1.Rows(i).Cells(7).Value
             dr(8) = Form1.DataGridView1.Rows(i).Cells(8).Value

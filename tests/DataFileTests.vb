@@ -37,6 +37,19 @@ Public Class DataFileTests
     End Sub
 
     <Test>
+    Public Sub EveryExchangeKeepsAnEmptyMarketCapEmpty()
+        BlankMarketCaps("FAX", "DAM", "GNQ", "BBB", "ITX")
+        Dim form As Form1 = StartForm()
+
+        For Each blank As KeyValuePair(Of Integer, String) In New Dictionary(Of Integer, String) From {{0, "FAX"}, {1, "DAM"}, {2, "GNQ"}, {3, "BBB"}}
+            form.ListBox1.SelectedIndex = blank.Key
+            Assert.That(MarketCapOf(form.DataGridView1, blank.Value), [Is].EqualTo(DBNull.Value), blank.Value)
+        Next
+        LoadTSX()
+        Assert.That(MarketCapOf(form.DataGridView1, "ITX"), [Is].EqualTo(DBNull.Value))
+    End Sub
+
+    <Test>
     Public Sub ALetterKeepsItsNamesAndAllBringsEveryRowBack()
         Dim form As Form1 = StartForm()
 

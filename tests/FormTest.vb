@@ -1,5 +1,6 @@
 Imports System.IO
 Imports System.Reflection
+Imports System.Text.RegularExpressions
 
 ''' <summary>
 ''' Each test starts the program's own Form1 on a start list, a favourites file and a copy of
@@ -52,6 +53,16 @@ Public MustInherit Class FormTest
         Dim onCellClick As MethodInfo = GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance)
         onCellClick.Invoke(grid, {New DataGridViewCellEventArgs(1, row)})
     End Sub
+
+    ''' <summary>Empties the market-cap field of the given companies in the data file.</summary>
+    Protected Shared Sub BlankMarketCaps(ByVal ParamArray blank() As String)
+        Dim file As String = Easyfund("Data Updates", "Companies.csv")
+        IO.File.WriteAllLines(file, IO.File.ReadAllLines(file).Select(Function(line) If(blank.Contains(line.Split(","c)(0)), Regex.Replace(line, "^((?:[^,]*,){5})[^,]*", "$1"), line)))
+    End Sub
+
+    Protected Shared Function MarketCapOf(ByVal grid As DataGridView, ByVal symbol As String) As Object
+        Return (From row As DataGridViewRow In grid.Rows Where CStr(row.Cells(0).Value) = symbol Select row.Cells(5).Value).Single()
+    End Function
 
     Protected Shared Function Symbols(ByVal grid As DataGridView) As String()
         Return (From row As DataGridViewRow In grid.Rows Where Not row.IsNewRow Select CStr(row.Cells(0).Value)).ToArray()

@@ -57,10 +57,12 @@ Public Class ResearchTests
     <Test>
     Public Sub ViewingFavouritesShowsThoseOfTheChosenExchange()
         File.WriteAllLines(Easyfund("Favourites.txt"), {"BCC", "EAX", "AAA"})
+        BlankMarketCaps("BCC")
         Dim form As Form1 = StartForm()
 
         Click(form.Button46)
 
+        Assert.That(MarketCapOf(form.DataGridView1, "BCC"), [Is].EqualTo(DBNull.Value))
         Assert.That(Symbols(form.DataGridView1), [Is].EqualTo({"AAA", "BCC"}))
         Assert.That(Symbols(form.DataGridView2), [Is].EqualTo({"AAA", "BCC"}))
         Assert.That(form.Label139.Text, [Is].EqualTo("2"))

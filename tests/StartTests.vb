@@ -18,6 +18,16 @@ Public Class StartTests
     End Sub
 
     <Test>
+    Public Sub ACompanyWithNoMarketCapKeepsAnEmptyCell()
+        BlankMarketCaps("BBB")
+
+        Dim form As Form1 = StartForm()
+
+        Assert.That(MarketCapOf(form.DataGridView1, "BBB"), [Is].EqualTo(DBNull.Value))
+        Assert.That(MarketCapOf(form.DataGridView1, "BCC"), [Is].EqualTo(600))
+    End Sub
+
+    <Test>
     Public Sub StartListWithAllStartsOnNasdaq()
         File.WriteAllLines(Easyfund("Easyfund.txt"), {"Companies.csv", "ALL"})
 
