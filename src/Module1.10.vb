@@ -1,6 +1,4 @@
 Partial Module Module1
-#Region "module level declarations"
-#End Region
 
     Public Sub SelectSearchPEG()
         ' Errors never reach the caller. A failing statement is skipped and the next one still

@@ -615,11 +615,10 @@ Partial Module Module1
 
         On Error Resume Next
 
-        On Error Resume Next
         ' If the file cannot be read, the error is skipped and FavouritesListNumber keeps its
         ' previous value.
         Dim lines() As String = File.ReadAllLines(FavouritesList)
-        FavouritesListNumber = Val(lines.Length)
+        FavouritesListNumber = lines.Length
 
     End Sub
 
@@ -627,13 +626,12 @@ Partial Module Module1
 
         On Error Resume Next
 
-        On Error Resume Next
         ' Call CountLinesFavouritesList first, and size StockCodes to at least
         ' FavouritesListNumber entries. Slots past the end of the array are skipped by On Error
         ' Resume Next, and lines past the end of the file come back as Nothing.
         Dim objReader6 As New System.IO.StreamReader(FavouritesList)
         Dim i As Integer
-        For i = 0 To Val(FavouritesListNumber) - 1
+        For i = 0 To FavouritesListNumber - 1
             StockCodes(i) = objReader6.ReadLine()
         Next
         objReader6.Close()
@@ -644,10 +642,9 @@ Partial Module Module1
 
         On Error Resume Next
 
-        On Error Resume Next
         Form1.ListBox5.Items.Clear()
         Dim j As Integer
-        For j = 0 To Val(FavouritesListNumber) - 1
+        For j = 0 To FavouritesListNumber - 1
             Form1.ListBox5.Items.Add(StockCodes(j))
         Next
         ' Setting Sorted after filling sorts the items alphabetically, and DeleteFavouritesList
@@ -668,7 +665,6 @@ Partial Module Module1
         ' instead.
         Form1.ListBox5.Items.Add(ShareCode)
 
-        On Error Resume Next
         Dim objReader As IO.StreamReader
         ' Append mode creates the file when it is missing. Duplicate codes and empty ShareCode
         ' values are written as they are.

@@ -124,7 +124,6 @@ Partial Module Module1
     ''' </summary>
     Public Sub LoadStartList()
         On Error Resume Next
-        On Error Resume Next
         Dim objViewFile As System.IO.StreamReader
         objViewFile = New System.IO.StreamReader(StartList)
         strFileName2 = objViewFile.ReadLine

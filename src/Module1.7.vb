@@ -202,7 +202,7 @@ Partial Module Module1
 
         ' Market cap is shown as a whole number with thousands separators, for example 1234567 as
         ' "1,234,567". A value of 0 shows as "0".
-        Form1.Label156.Text = Format(Val(AvgMarketCap), "#,###,##0")
+        Form1.Label156.Text = Format(AvgMarketCap, "#,###,##0")
 
     End Sub
 
